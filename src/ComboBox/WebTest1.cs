@@ -41,7 +41,6 @@ namespace Combobox
             IList<ComboBoxItem> items = Pages.SilverlightApplication.SilverlightApp.Item0Combobox.Items;
             // Selects the entry whose text is "Second"; the list must already hold such an entry.
             Pages.SilverlightApplication.SilverlightApp.Item0Combobox.SelectItemByText(true, "Second");
-            int i = 2;
         }
     }
 }
